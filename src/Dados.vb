@@ -19,10 +19,10 @@ Public Class Dados
     Private Sub data_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Every lookup below uses this "Clientes" table name.
         da.Fill(ds, "Clientes")
-        txtnome.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "nome")
-        txtcodigo.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "codigo")
-        txtendereco.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "endereco")
-        txttelefone.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "telefone")
+        txtnome.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "nome", False, DataSourceUpdateMode.Never)
+        txtcodigo.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "codigo", False, DataSourceUpdateMode.Never)
+        txtendereco.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "endereco", False, DataSourceUpdateMode.Never)
+        txttelefone.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "telefone", False, DataSourceUpdateMode.Never)
     End Sub
 
     Private Sub btnnext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnproximo.Click
