@@ -25,7 +25,13 @@ Public Class VisualizarImprimir
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        ' After the preview, the document still holds the preview's controller: print to the printer.
+        PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
         PrintDocument1.Print()
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
     End Sub
 
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
