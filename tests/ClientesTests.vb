@@ -14,7 +14,7 @@ Public Class ClientesTests
         Using con As New SqliteConnection("Data Source=" & Path.Combine(folder, "Cadastro.mdb"))
             con.Open()
             Using cmd As New SqliteCommand("CREATE TABLE Clientes (codigo INTEGER, nome TEXT, endereco TEXT, telefone TEXT);" &
-                "INSERT INTO Clientes VALUES (1, 'Ana', 'Rua A', '1111'), (2, 'Bruno', 'Rua B', '2222'), (3, 'Carla', 'Rua C', '3333')", con)
+                "INSERT INTO Clientes VALUES (11, 'Ana', 'Rua A', '1111'), (12, 'Bruno', 'Rua B', '2222'), (13, 'Carla', 'Rua C', '3333')", con)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
@@ -76,7 +76,7 @@ Public Class ClientesTests
     <Fact>
     Public Sub StartShowsTheFirstClient()
         Using form As Dados = Start()
-            Assert.Equal("1 Ana Rua A 1111", Shown(form))
+            Assert.Equal("11 Ana Rua A 1111", Shown(form))
         End Using
     End Sub
 
@@ -84,13 +84,13 @@ Public Class ClientesTests
     Public Sub NextStepsAndStopsAtTheLastClient()
         Using form As Dados = Start()
             Click(form, "btnproximo")
-            Assert.Equal("2 Bruno Rua B 2222", Shown(form))
+            Assert.Equal("12 Bruno Rua B 2222", Shown(form))
             Click(form, "btnproximo")
             Modal(Sub() Click(form, "btnproximo"), Sub(box) Press(box, "OK"))
-            Assert.Equal("3 Carla Rua C 3333", Shown(form))
+            Assert.Equal("13 Carla Rua C 3333", Shown(form))
             ' The index rolled back: one step back is the next-to-last client.
             Click(form, "btnanterior")
-            Assert.Equal("2 Bruno Rua B 2222", Shown(form))
+            Assert.Equal("12 Bruno Rua B 2222", Shown(form))
         End Using
     End Sub
 
@@ -98,11 +98,11 @@ Public Class ClientesTests
     Public Sub PreviousStepsAndStopsAtTheFirstClient()
         Using form As Dados = Start()
             Modal(Sub() Click(form, "btnanterior"), Sub(box) Press(box, "OK"))
-            Assert.Equal("1 Ana Rua A 1111", Shown(form))
+            Assert.Equal("11 Ana Rua A 1111", Shown(form))
             Click(form, "btnproximo")
             Click(form, "btnproximo")
             Click(form, "btnanterior")
-            Assert.Equal("2 Bruno Rua B 2222", Shown(form))
+            Assert.Equal("12 Bruno Rua B 2222", Shown(form))
         End Using
     End Sub
 
@@ -111,9 +111,10 @@ Public Class ClientesTests
         Using form As Dados = Start()
             Click(form, "btnproximo")
             form.ActiveControl = form.Controls("txtnome")
+            ' A click on < first moves the focus there, which validates the field.
             form.ActiveControl = form.Controls("btnanterior")
             Click(form, "btnanterior")
-            Assert.Equal("1 Ana Rua A 1111", Shown(form))
+            Assert.Equal("11 Ana Rua A 1111", Shown(form))
         End Using
     End Sub
 
@@ -135,7 +136,7 @@ Public Class ClientesTests
                   Sub(preview)
                       Dim page As VisualizarImprimir = CType(preview, VisualizarImprimir)
                       Assert.Equal("Visualizar - Imprimir", page.Text)
-                      Assert.Equal("2 Bruno Rua B 2222", page.ccodigo & " " & page.cnome & " " & page.cendereco & " " & page.ctelefone)
+                      Assert.Equal("12 Bruno Rua B 2222", page.ccodigo & " " & page.cnome & " " & page.cendereco & " " & page.ctelefone)
                       page.Close()
                   End Sub)
         End Using
@@ -178,7 +179,7 @@ Public Class ClientesTests
         Dim text As New Process With {.StartInfo = New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
         text.Start()
         Dim page As String = text.StandardOutput.ReadToEnd()
-        For Each expected As String In {"Dados do Cliente", "2", "Bruno", "Rua B", "2222"}
+        For Each expected As String In {"Dados do Cliente", "12", "Bruno", "Rua B", "2222"}
             Assert.Contains(expected, page)
         Next
     End Sub
@@ -189,7 +190,7 @@ Public Class ClientesTests
             Click(form, "btnproximo")
             Modal(Sub() Click(form, "btnVisualizar"), Sub(preview) Click(preview, "btnExit"))
             Assert.True(form.Visible)
-            Assert.Equal("2 Bruno Rua B 2222", Shown(form))
+            Assert.Equal("12 Bruno Rua B 2222", Shown(form))
         End Using
     End Sub
 End Class
