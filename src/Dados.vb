@@ -52,10 +52,10 @@ Public Class Dados
     ''' to detect either end.
     ''' </summary>
     Private Sub detalhes()
-        txtnome.Text = ds.Tables("Clientes").Rows(registro).Item("nome")
-        txtcodigo.Text = ds.Tables("Clientes").Rows(registro).Item("codigo")
-        txtendereco.Text = ds.Tables("Clientes").Rows(registro).Item("endereco")
-        txttelefone.Text = ds.Tables("Clientes").Rows(registro).Item("telefone")
+        txtnome.Text = ds.Tables("Clientes").Rows(registro).Item("nome").ToString()
+        txtcodigo.Text = ds.Tables("Clientes").Rows(registro).Item("codigo").ToString()
+        txtendereco.Text = ds.Tables("Clientes").Rows(registro).Item("endereco").ToString()
+        txttelefone.Text = ds.Tables("Clientes").Rows(registro).Item("telefone").ToString()
     End Sub
 
 

@@ -14,7 +14,7 @@ Public Class ClientesTests
         Using con As New SqliteConnection("Data Source=" & Path.Combine(folder, "Cadastro.mdb"))
             con.Open()
             Using cmd As New SqliteCommand("CREATE TABLE Clientes (codigo INTEGER, nome TEXT, endereco TEXT, telefone TEXT);" &
-                "INSERT INTO Clientes VALUES (11, 'Ana', 'Rua A', '1111'), (12, 'Bruno', 'Rua B', '2222'), (13, 'Carla', 'Rua C', '3333')", con)
+                "INSERT INTO Clientes VALUES (11, 'Ana', 'Rua A', '1111'), (12, 'Bruno', 'Rua B', '2222'), (13, 'Carla', 'Rua C', NULL)", con)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
@@ -85,9 +85,13 @@ Public Class ClientesTests
         Using form As Dados = Start()
             Click(form, "btnproximo")
             Assert.Equal("12 Bruno Rua B 2222", Shown(form))
-            Click(form, "btnproximo")
-            Modal(Sub() Click(form, "btnproximo"), Sub(box) Press(box, "OK"))
-            Assert.Equal("13 Carla Rua C 3333", Shown(form))
+            Modal(Sub()
+                      Click(form, "btnproximo")
+                      ' A client with no telephone is a client still, not the end.
+                      Assert.Equal("13 Carla Rua C ", Shown(form))
+                      Click(form, "btnproximo")
+                  End Sub, Sub(box) Press(box, "OK"))
+            Assert.Equal("13 Carla Rua C ", Shown(form))
             ' The index rolled back: one step back is the next-to-last client.
             Click(form, "btnanterior")
             Assert.Equal("12 Bruno Rua B 2222", Shown(form))
