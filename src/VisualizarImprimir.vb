@@ -8,19 +8,21 @@ Public Class VisualizarImprimir
     ''' form is shown.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        e.Graphics.DrawString("Dados do Cliente", New Font("arial", 40, FontStyle.Regular), Brushes.Black, 160, 80)
+        Using titulo As New Font("arial", 40, FontStyle.Regular), fonte As New Font("arial", 15, FontStyle.Regular)
+            e.Graphics.DrawString("Dados do Cliente", titulo, Brushes.Black, 160, 80)
 
-        e.Graphics.DrawString("Código   : ", New Font("arial", 15, FontStyle.Regular), Brushes.Black, 20, 200)
-        e.Graphics.DrawString(ccodigo, New Font("arial", 15, FontStyle.Regular), Brushes.Black, 220, 200)
+            e.Graphics.DrawString("Código   : ", fonte, Brushes.Black, 20, 200)
+            e.Graphics.DrawString(ccodigo, fonte, Brushes.Black, 220, 200)
 
-        e.Graphics.DrawString("Nome     : ", New Font("arial", 15, FontStyle.Regular), Brushes.Black, 20, 230)
-        e.Graphics.DrawString(cnome, New Font("arial", 15, FontStyle.Regular), Brushes.Black, 220, 230)
+            e.Graphics.DrawString("Nome     : ", fonte, Brushes.Black, 20, 230)
+            e.Graphics.DrawString(cnome, fonte, Brushes.Black, 220, 230)
 
-        e.Graphics.DrawString("Endereço : ", New Font("arial", 15, FontStyle.Regular), Brushes.Black, 20, 260)
-        e.Graphics.DrawString(cendereco, New Font("arial", 15, FontStyle.Regular), Brushes.Black, 220, 260)
+            e.Graphics.DrawString("Endereço : ", fonte, Brushes.Black, 20, 260)
+            e.Graphics.DrawString(cendereco, fonte, Brushes.Black, 220, 260)
 
-        e.Graphics.DrawString("Telefone : ", New Font("arial", 15, FontStyle.Regular), Brushes.Black, 20, 290)
-        e.Graphics.DrawString(ctelefone, New Font("arial", 15, FontStyle.Regular), Brushes.Black, 220, 290)
+            e.Graphics.DrawString("Telefone : ", fonte, Brushes.Black, 20, 290)
+            e.Graphics.DrawString(ctelefone, fonte, Brushes.Black, 220, 290)
+        End Using
 
     End Sub
 
