@@ -164,6 +164,7 @@ Public Class ClientesTests
     <Fact>
     Public Sub ImprimirPrintsThePageAfterThePreview()
         Dim spool As String = "/var/spool/cups-pdf/" & Environment.UserName
+        Directory.CreateDirectory(spool) ' CUPS-PDF makes it only at the first job
         Dim before As String() = Directory.GetFiles(spool, "*.pdf")
         Using form As Dados = Start()
             Click(form, "btnproximo")
