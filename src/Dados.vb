@@ -16,7 +16,7 @@ Public Class Dados
     Dim da As New OleDbDataAdapter(cmd)
     Dim ds As New DataSet
 
-    Private Sub data_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Dados_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Every lookup below uses this "Clientes" table name.
         da.Fill(ds, "Clientes")
         txtnome.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "nome", False, DataSourceUpdateMode.Never)
@@ -25,7 +25,7 @@ Public Class Dados
         txttelefone.DataBindings.Add("text", ds.Tables("Clientes").DefaultView, "telefone", False, DataSourceUpdateMode.Never)
     End Sub
 
-    Private Sub btnnext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnproximo.Click
+    Private Sub btnproximo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnproximo.Click
         Try
             ' Step first; any exception from detalhes rolls the index back, so registro always
             ' stays on a valid row.
@@ -37,7 +37,7 @@ Public Class Dados
         End Try
     End Sub
 
-    Private Sub btnprevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnanterior.Click
+    Private Sub btnanterior_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnanterior.Click
         Try
             registro = registro - 1
             detalhes()
